@@ -68,6 +68,13 @@ Module Aiuto
         Return Array.Find(Esercizio.ControlloOrdinaImmagini1.ImmaginiDaSpostare, Function(P) P IsNot Nothing AndAlso Ordine.Equals(P.Tag))
     End Function
 
+    ''' <summary>How long the Suona button keeps the program busy, in milliseconds.</summary>
+    Function DurataSuona(Esercizio As Form7) As Long
+        Dim Orologio As Stopwatch = Stopwatch.StartNew()
+        Esercizio.PulsanteSuona.PerformClick()
+        Return Orologio.ElapsedMilliseconds
+    End Function
+
     Function Conteggio(Esercizio As Form7, Nome As String) As String
         Return Esercizio.EsattiErratiOrizzontale1.Controls(Nome).Text
     End Function

@@ -4,6 +4,8 @@ Public Class EsercizioTest
     <Fact>
     Sub ConIlMouseSiOrdinaSiPassaAvantiESiAzzera()
         ConEsercizio(0, Sub(Esercizio)
+                            ' The three sounds again, 300 ms apart
+                            Assert.InRange(DurataSuona(Esercizio), 900, 10000)
                             Dim Caselle = Esercizio.ControlloOrdinaImmagini1.ImmaginiOrdinamento
                             Trascina(Immagine(Esercizio, "2"), Caselle(1))
                             Assert.Equal("Errati 1", Conteggio(Esercizio, "Errati"))
@@ -46,6 +48,7 @@ Public Class EsercizioTest
     <Fact>
     Sub ConLaTastieraSpazioSpostaLaSelezioneEInvioLaMette()
         ConEsercizio(1, Sub(Esercizio)
+                            Assert.InRange(DurataSuona(Esercizio), 0, 300)
                             Dim Foto = Esercizio.ControlloOrdinaImmagini1.ImmaginiDaSpostare
                             Tasto(Esercizio, WM_KEYUP, Keys.Space)
                             Assert.Equal(Color.Red, Foto(1).BackColor)
