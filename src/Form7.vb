@@ -90,6 +90,7 @@ Partial Class Form7
                                                            New System.Drawing.Point(0, Me.Height), _
                                                            Color.Gold, Color.Sienna)
         g.FillRectangle(gradientBrush, Me.ClientRectangle)
+        gradientBrush.Dispose()
     End Sub
 
 

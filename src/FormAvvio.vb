@@ -9,6 +9,7 @@ Friend Class FormAvvio
         Dim lgbDescription As New LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), Color.BlanchedAlmond, Color.BlueViolet)
         ' Fill the form's client area with the gradient brush. 
         g.FillRectangle(lgbDescription, Me.ClientRectangle)
+        lgbDescription.Dispose()
     End Sub
 
     Private Sub BottoneAvvio_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BottoneAvvio.Click

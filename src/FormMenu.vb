@@ -5,6 +5,7 @@ Friend Class FormMenu
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         Dim lgbDescription As New LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), Color.LightCyan, Color.SteelBlue)
         e.Graphics.FillRectangle(lgbDescription, Me.ClientRectangle)
+        lgbDescription.Dispose()
     End Sub
 
     Private Sub FormMenu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
