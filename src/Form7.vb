@@ -75,7 +75,7 @@ Partial Class Form7
             Exit Sub
         End If
     End Sub
-    Private Sub FormEs1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub Form7_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ' Releases the keyboard hook so it stops raising events after the form closes.
         ControlloTastiera.Dispose()
         ControlloTastiera = Nothing
