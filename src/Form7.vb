@@ -139,8 +139,7 @@ Partial Class Form7
             ' boxes above use the same 1..3 numbering.
             ControlloOrdinaImmagini1.ImmaginiDaSpostare(PosChose).Tag = Ordine.ToString
             ' Ordine is 1-based and CasoImmagine is 0-based, hence the minus one.
-            Dim MioSuono As String = Lista(CasoImmagine(Ordine - 1))
-            ControlloOrdinaImmagini1.ImmaginiDaSpostare(PosChose).Image = System.Drawing.Image.FromFile(MioSuono)
+            ControlloOrdinaImmagini1.ImmaginiDaSpostare(PosChose).Image = System.Drawing.Image.FromFile(Lista(CasoImmagine(Ordine - 1)))
             ControlloOrdinaImmagini1.ImmaginiDaSpostare(PosChose).BackColor = Color.White
             If My.Settings.ModalitaInput = 2 Then
                 ControlloOrdinaImmagini1.AttivaScansioneAutomatica()
